@@ -77,6 +77,7 @@ Public Class Form1
 
     Private Sub Form1_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
         Dim Start, Ziel As Point
+        Grafik = e.Graphics
         ' In design coordinates, y = 110 separates the inputs from the results. x = 289 separates
         ' the step-up half from the step-down half, and x = 144 and x = 434 separate the low-pass
         ' and high-pass columns.
