@@ -290,7 +290,7 @@ Public Class Form1
     ''' </summary>
     Private Function QBges_SP(Xs As Double, Xp As Double, R2 As Double, X2 As Double) As String
         Dim ZS, Zp, Z2, Zser, Zpar, IZ, IL, IR, VZ, VL, VR As New complex
-        Dim Betrag_VZ, Betrag_VL, Betrag_VR As Double
+        Dim Betrag_VS, Betrag_VP, Betrag_VR As Double
         Dim QS, QP, Q2, QB As Double
         Z2.Re = R2
         Z2.Im = X2
@@ -312,15 +312,15 @@ Public Class Form1
         Zser.Im = 0
         IR = Div_complex(Zser, Z2)
         IL = Mult_complex(VL, IR)
-        ' Betrag_VZ holds |VR|, the voltage across the series element. Betrag_VR holds |IL|, the
+        ' Betrag_VS holds |VR|, the voltage across the series element. Betrag_VR holds |IL|, the
         ' voltage across R2.
-        Betrag_VZ = Sqrt(Pow(VR.Re, 2) + Pow(VR.Im, 2))
-        Betrag_VL = Sqrt(Pow(VL.Re, 2) + Pow(VL.Im, 2))
+        Betrag_VS = Sqrt(Pow(VR.Re, 2) + Pow(VR.Im, 2))
+        Betrag_VP = Sqrt(Pow(VL.Re, 2) + Pow(VL.Im, 2))
         Betrag_VR = Sqrt(Pow(IL.Re, 2) + Pow(IL.Im, 2))
         ' Abs makes the result independent of capacitor or inductor sign. R2 is kept positive by
         ' the input checks, so Q2 needs no Abs.
-        QS = Abs(Pow(Betrag_VZ, 2) / ZS.Im)
-        QP = Abs(Pow(Betrag_VL, 2) / Zp.Im)
+        QS = Abs(Pow(Betrag_VS, 2) / ZS.Im)
+        QP = Abs(Pow(Betrag_VP, 2) / Zp.Im)
         Q2 = Pow(Betrag_VR, 2) / Z2.Re
         QB = (QS + QP) / (2 * Q2)
         QBges_SP = "QB = " & Format(QB, "0.000")
@@ -332,8 +332,8 @@ Public Class Form1
     ''' </summary>
     Private Function QBges_PS(Xp As Double, Xs As Double, R2 As Double, X2 As Double) As String
         Dim ZS, Zp, Z2, Zser, Zpar, IZ, IL, IR, VZ, VL As New complex
-        Dim Betrag_VZ, Betrag_VL, Betrag_VR As Double
-        Dim QP, Q2, QB As Double
+        Dim Betrag_VS, Betrag_VP, Betrag_VR As Double
+        Dim QS, QP, Q2, QB As Double
         Z2.Re = R2
         Z2.Im = X2
         Zp.Re = 0
@@ -352,16 +352,15 @@ Public Class Form1
         Zser.Im = 0
         IR = Div_complex(Zser, Z2)
         IL = Mult_complex(IZ, IR)
-        Betrag_VZ = Sqrt(Pow(VL.Re, 2) + Pow(VL.Im, 2))
-        ' The shunt sees the whole source, so Betrag_VL is always 1. If Xp is the 10^99 sentinel,
+        Betrag_VS = Sqrt(Pow(VL.Re, 2) + Pow(VL.Im, 2))
+        ' The shunt sees the whole source, so Betrag_VP is always 1. If Xp is the 10^99 sentinel,
         ' QP is about 1e-99 and the absent element adds nothing.
-        Betrag_VL = Sqrt(Pow(VZ.Re, 2) + Pow(VZ.Im, 2))
+        Betrag_VP = Sqrt(Pow(VZ.Re, 2) + Pow(VZ.Im, 2))
         Betrag_VR = Sqrt(Pow(IL.Re, 2) + Pow(IL.Im, 2))
-        Dim QR As Double
-        QP = Abs(Pow(Betrag_VL, 2) / Zp.Im)
-        QR = Abs(Pow(Betrag_VZ, 2) / ZS.Im)
+        QP = Abs(Pow(Betrag_VP, 2) / Zp.Im)
+        QS = Abs(Pow(Betrag_VS, 2) / ZS.Im)
         Q2 = Pow(Betrag_VR, 2) / Z2.Re
-        QB = (QR + QP) / (2 * Q2)
+        QB = (QS + QP) / (2 * Q2)
         QBges_PS = "QB = " & Format(QB, "0.000")
     End Function
 
